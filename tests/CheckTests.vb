@@ -72,7 +72,7 @@ Public Class CheckTests
             Form.TabControl1.SelectedIndex = 0
             contentClick.Invoke(Form.DataGridView1, {New DataGridViewCellEventArgs(0, row.Index)})
             Dim cell As DataGridViewLinkCell = row.Cells("Req")
-            Assert.NotNull(cell.FormattedValue)
+            Assert.NotNull(cell.FormattedValue) ' reading it runs CellFormatting, which colours the link
             Assert.Equal(If(isLink, 2, 0), Form.TabControl1.SelectedIndex)
             Assert.Equal(isLink, cell.LinkColor <> Color.Black)
         Next

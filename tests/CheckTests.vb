@@ -107,8 +107,8 @@ Public Class CheckTests
             Dim req As Requirement = Checked(pc, name)
             Assert.NotNull(req.Version)
             Assert.False(req.Status)
+            If name <> "OS" Then Assert.Equal("Not installed", req.FriendlyVersion)
         Next
-        Assert.Equal("Not installed", Checked(pc, "SQL").FriendlyVersion)
     End Sub
 
 End Class

@@ -79,6 +79,8 @@ Public Class frmCheck
     End Sub
 
     Private Sub DataGridView1_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
+        ' A click on the column header's text comes with row index -1: it opens no page.
+        If e.RowIndex < 0 Then Exit Sub
         Dim columnName As String = DataGridView1.Columns(e.ColumnIndex).Name
         Select Case columnName
             Case "Req"

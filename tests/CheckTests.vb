@@ -76,6 +76,10 @@ Public Class CheckTests
             Assert.Equal(If(isLink, 2, 0), Form.TabControl1.SelectedIndex)
             Assert.Equal(isLink, cell.LinkColor <> Color.Black)
         Next
+        Form.TabControl1.SelectedIndex = 0
+        ' Mono raises no content click for a header, which Windows does with row index -1: call the handler.
+        GetType(frmCheck).GetMethod("DataGridView1_CellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Form, {Form.DataGridView1, New DataGridViewCellEventArgs(0, -1)})
+        Assert.Equal(0, Form.TabControl1.SelectedIndex)
     End Sub
 
     <Fact>

@@ -43,7 +43,7 @@ Public Class frmCheck
     End Sub
 
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles btCheck.Click
+    Private Sub btCheck_Click(sender As System.Object, e As System.EventArgs) Handles btCheck.Click
         Try
             InitGrid(1000)
             For Each row As DataGridViewRow In DataGridView1.Rows
